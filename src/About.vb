@@ -1,0 +1,9 @@
+Public Class About
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+
+        Close()
+
+    End Sub
+
+End Class
