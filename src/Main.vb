@@ -698,7 +698,7 @@ Public Class Main
                         Full3 = ListBox3.SelectedItem.ToString
                         Full4 = ListBox4.SelectedItem.ToString
                         Full5 = ListBox5.SelectedItem.ToString
-                        Full6 = CStr(ListBox6.SelectedIndex.ToString)
+                        Full6 = ListBox6.SelectedItem.ToString
                         ' On the last point ii + 1 is past the end, so setting the index throws
                         ' and the empty Catch ends the flight. The selection stays on the last
                         ' point, so the keypad delete shortcut then removes that point.
@@ -708,7 +708,7 @@ Public Class Main
                         ZEndVal = ListBox3.SelectedItem.ToString
                         ZStartval = ListBox4.SelectedItem.ToString
                         YStartVal = ListBox5.SelectedItem.ToString
-                        FoV_i = CStr(ListBox6.SelectedIndex.ToString)
+                        FoV_i = ListBox6.SelectedItem.ToString
                         ' Each step is the gap between two points divided by Speed, and the loop
                         ' below subtracts it Speed times, so the last write lands exactly on the
                         ' next point. Example: start 10, end 20 and Speed 1000 give a step of
@@ -969,7 +969,7 @@ Public Class Main
                 Value2(0) = BitConverter.ToSingle(tmp1, 0)
                 'Now tmp1 represents address (Base 0x16) to (Base 10) - not the address
 
-                FoV -= 0.02 'FoV Decrease, FoV = Global Variable
+                FoV = Value2(0) - 0.02 'FoV Decrease from the game's value
 
                 Value2(1) = FoV 'Creates the memory Value
 
@@ -1040,7 +1040,7 @@ Public Class Main
 
                 End If
 
-                FoV += CSng(FoV_Decrease) 'FoV Increase ( + )
+                FoV = Value2(0) + CSng(FoV_Decrease) 'FoV Increase ( + ) from the game's value
 
                 Value2(1) = FoV 'Creates the memory Value
 
