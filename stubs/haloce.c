@@ -42,7 +42,7 @@ int main(int argc, char **argv)
     int i;
 
     prctl(PR_SET_PTRACER, PR_SET_PTRACER_ANY);
-    for (i = 1; i < argc; i++)
+    for (i = 1; i < argc && i <= 6; i++)
         strcat(strncat(line, argv[i], 32), " ");
     set_camera(camera, line);
     memset(shown, 0xff, sizeof shown);

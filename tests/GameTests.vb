@@ -106,7 +106,7 @@ Public Class GameTests
     Public Sub Keypad4RaisesAndKeypad6LowersTheGameFoV()
         OnMain(Sub(m) m.Decrease_FoV())
         Assert.Equal(1.22F, Game.WaitFor(Function(v) v(5) <> 1.2F)(5), 5)
-        OnMain(Sub(m) m.Increase_FoV())
+        Game.SetCamera("1 2 3 0.25 0.5 1.2")
         OnMain(Sub(m) m.Increase_FoV())
         Assert.Equal(1.18F, Game.WaitFor(Function(v) v(5) < 1.19F)(5), 5)
     End Sub
