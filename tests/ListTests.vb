@@ -24,9 +24,9 @@ Public Class ListTests
     Public Sub Keypad8WithNoRowSelectedShowsTheMessage()
         OnMain(Sub(m) AddRows(m, First))
         Dim text As String = Nothing
-        Assert.True(HoldKey("KP_8", Function(m) Application.OpenForms.Cast(Of Form)().Any(Function(f) f.Modal)))
+        Assert.True(HoldKey("KP_8", Function(m) ModalWindows().Any()))
         Do
-            Dim box = OnMain(Function(m) Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal))
+            Dim box = OnMain(Function(m) ModalWindows().LastOrDefault())
             If box Is Nothing Then Exit Do
             text = MessageText(box)
             box.Invoke(Sub() box.Close())

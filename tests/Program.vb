@@ -43,7 +43,7 @@ Public Module Program
     Public Sub AnswerNextDialog(answer As Action(Of Form))
         Dim timer As New System.Windows.Forms.Timer With {.Interval = 100}
         AddHandler timer.Tick, Sub()
-                                   Dim dialog = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Modal)
+                                   Dim dialog = ModalWindows().FirstOrDefault()
                                    If dialog IsNot Nothing Then
                                        timer.Dispose()
                                        answer(dialog)
@@ -51,6 +51,11 @@ Public Module Program
                                End Sub
         timer.Start()
     End Sub
+
+    ''' <summary>The program's open modal windows, the innermost last.</summary>
+    Public Function ModalWindows() As IEnumerable(Of Form)
+        Return Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal)
+    End Function
 
     ''' <summary>Types a path into a file dialog and accepts it.</summary>
     Public Sub ChooseFile(dialog As Form, path As String)
