@@ -326,12 +326,12 @@ Partial Class Main
         '
         'SaveFileDialog1
         '
-        Me.SaveFileDialog1.Filter = """CamFlyer Files|*.cfhce"""
+        Me.SaveFileDialog1.Filter = "CamFlyer Files|*.cfhce"
         '
         'OpenFileDialog1
         '
         Me.OpenFileDialog1.FileName = "OpenFileDialog1"
-        Me.OpenFileDialog1.Filter = """CamFlyer Files|*.cfhce"""
+        Me.OpenFileDialog1.Filter = "CamFlyer Files|*.cfhce"
         '
         'Timer1
         '
