@@ -89,6 +89,7 @@ Public Class Main
 
         'listbox1 is a listbox control; index is a property that represents index WHICH item you have clicked on; items is the set of lines of listbox1;
 
+        If ListBox1.SelectedIndex = -1 Then Exit Sub
         LineSelected = ListBox1.SelectedIndex.ToString
 
         'LineSelected will represent the number of double clicked item on the listbox 1
@@ -125,6 +126,7 @@ Public Class Main
 
         'listbox2 is a listbox control; index is a property that represents index WHICH item you have clicked on; items is the set of lines of listbox2;
 
+        If ListBox1.SelectedIndex = -1 Then Exit Sub
         LineSelected = ListBox1.SelectedIndex.ToString
 
         'LineSelected will represent the number of double clicked item on the listbox 2
@@ -161,6 +163,7 @@ Public Class Main
 
         'listbox3 is a listbox control; index is a property that represents index WHICH item you have clicked on; items is the set of lines of listbox3;
 
+        If ListBox1.SelectedIndex = -1 Then Exit Sub
         LineSelected = ListBox1.SelectedIndex.ToString
 
         'LineSelected will represent the number of double clicked item on the listbox 3
@@ -196,6 +199,7 @@ Public Class Main
 
         'listbox4 is a listbox control; index is a property that represents index WHICH item you have clicked on; items is the set of lines of listbox4;
 
+        If ListBox1.SelectedIndex = -1 Then Exit Sub
         LineSelected = ListBox1.SelectedIndex.ToString
 
         'LineSelected will represent the number of double clicked item on the listbox 4
@@ -229,6 +233,7 @@ Public Class Main
 
         'listbox5 is a listbox control; index is a property that represents index WHICH item you have clicked on; items is the set of lines of listbox5;
 
+        If ListBox1.SelectedIndex = -1 Then Exit Sub
         LineSelected = ListBox1.SelectedIndex.ToString
 
         'LineSelected will represent the number of double clicked item on the listbox 5
@@ -263,6 +268,7 @@ Public Class Main
 
         'listbox6 is a listbox control; index is a property that represents index WHICH item you have clicked on; items is the set of lines of listbox6;
 
+        If ListBox1.SelectedIndex = -1 Then Exit Sub
         LineSelected = ListBox1.SelectedIndex.ToString
 
         'LineSelected will represent the number of double clicked item on the listbox 6
@@ -296,6 +302,7 @@ Public Class Main
 
         'listbox7 is a listbox control; index is a property that represents index WHICH item you have clicked on; items is the set of lines of listbox7;
 
+        If ListBox1.SelectedIndex = -1 Then Exit Sub
         LineSelected = ListBox1.SelectedIndex.ToString
 
         'LineSelected will represent the number of double clicked item on the listbox 7
@@ -334,6 +341,7 @@ Public Class Main
         Dim x As Integer = CInt(ListBox1.SelectedIndex.ToString)
 
         ' x is the index (integer type) of the selected item on listbox1
+        If x = -1 Then Exit Sub
 
         ListBox2.Items.RemoveAt(x) ' removes item at index(from the index of the selected item on listbox1)
         ListBox3.Items.RemoveAt(x) ' do the same thing for the other listboxes
@@ -594,6 +602,7 @@ Public Class Main
 
     Sub Camera()
 
+        If ListBox1.Items.Count = 0 Then Exit Sub
         ' The flight starts from the first point. ListBox7 follows through ListBox1's handler.
         ListBox1.SelectedIndex = 0
         ListBox2.SelectedIndex = 0

@@ -66,6 +66,7 @@ Public Class GameTests
 
     <Fact>
     Public Sub FlightEndsOnTheLastPoint()
+        OnMain(Sub(m) m.Button4.PerformClick())
         Dim camera = Fly(True)
         Dim wanted = {5, 6, 7, 0.75, 1, 0.8}
         For i = 0 To 5

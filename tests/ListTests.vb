@@ -12,6 +12,8 @@ Public Class ListTests
     Public Sub DeleteSelectedRemovesThatRowFromAllSevenLists()
         OnMain(Sub(m)
                    AddRows(m, First, Second, Third)
+                   m.Button2.PerformClick()
+                   Assert.Equal(3, m.ListBox7.Items.Count)
                    m.ListBox3.SelectedIndex = 1
                    m.Button2.PerformClick()
                    Assert.Equal(2, m.ListBox7.Items.Count)
@@ -89,8 +91,11 @@ Public Class ListTests
     Public Sub EditingARowThroughCoordsChangesOnlyThatRow()
         OnMain(Sub(m)
                    AddRows(m, First, Second, Third)
+                   Dim doubleClick = Sub() GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(m.ListBox5, {EventArgs.Empty})
+                   doubleClick()
+                   Assert.False(CamFlyer_HaloCE.My.MyProject.Forms.Coords.Visible)
                    m.ListBox5.SelectedIndex = 1
-                   GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(m.ListBox5, {EventArgs.Empty})
+                   doubleClick()
                    With CamFlyer_HaloCE.My.MyProject.Forms.Coords
                        Assert.True(.Visible)
                        Assert.Equal("1.2", .TextBox6.Text)
