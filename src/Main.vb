@@ -373,7 +373,7 @@ Public Class Main
         ' This filter replaces the one set in the designer.
         SaveFileDialog1.Filter = "CamFlyer Files (*.cfhce)|*.cfhce"
 
-        SaveFileDialog1.ShowDialog()
+        If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
 
         Dim writer As System.IO.StreamWriter
 
@@ -445,14 +445,14 @@ Public Class Main
 
     Sub LoadList()  'Loads the list
 
-        Try
+        Dim reader As System.IO.StreamReader = Nothing
 
-            Dim reader As System.IO.StreamReader
+        Try
 
             ' This filter replaces the one set in the designer.
             OpenFileDialog1.Filter = "CamFlyer Files (*.cfhce)|*.cfhce"
 
-            OpenFileDialog1.ShowDialog()
+            If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
 
             If OpenFileDialog1.FileName <> "" Then
 
@@ -506,6 +506,8 @@ Public Class Main
             End If
 
         Catch ex As Exception
+
+            If reader IsNot Nothing Then reader.Close()
 
         End Try
 
