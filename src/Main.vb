@@ -90,7 +90,7 @@ Public Class Main
         'listbox1 is a listbox control; index is a property that represents index WHICH item you have clicked on; items is the set of lines of listbox1;
 
         If ListBox1.SelectedIndex = -1 Then Exit Sub
-        LineSelected = ListBox1.SelectedIndex.ToString
+        LineSelected = ListBox1.SelectedIndex
 
         'LineSelected will represent the number of double clicked item on the listbox 1
 
@@ -127,7 +127,7 @@ Public Class Main
         'listbox2 is a listbox control; index is a property that represents index WHICH item you have clicked on; items is the set of lines of listbox2;
 
         If ListBox1.SelectedIndex = -1 Then Exit Sub
-        LineSelected = ListBox1.SelectedIndex.ToString
+        LineSelected = ListBox1.SelectedIndex
 
         'LineSelected will represent the number of double clicked item on the listbox 2
 
@@ -164,7 +164,7 @@ Public Class Main
         'listbox3 is a listbox control; index is a property that represents index WHICH item you have clicked on; items is the set of lines of listbox3;
 
         If ListBox1.SelectedIndex = -1 Then Exit Sub
-        LineSelected = ListBox1.SelectedIndex.ToString
+        LineSelected = ListBox1.SelectedIndex
 
         'LineSelected will represent the number of double clicked item on the listbox 3
 
@@ -200,7 +200,7 @@ Public Class Main
         'listbox4 is a listbox control; index is a property that represents index WHICH item you have clicked on; items is the set of lines of listbox4;
 
         If ListBox1.SelectedIndex = -1 Then Exit Sub
-        LineSelected = ListBox1.SelectedIndex.ToString
+        LineSelected = ListBox1.SelectedIndex
 
         'LineSelected will represent the number of double clicked item on the listbox 4
 
@@ -234,7 +234,7 @@ Public Class Main
         'listbox5 is a listbox control; index is a property that represents index WHICH item you have clicked on; items is the set of lines of listbox5;
 
         If ListBox1.SelectedIndex = -1 Then Exit Sub
-        LineSelected = ListBox1.SelectedIndex.ToString
+        LineSelected = ListBox1.SelectedIndex
 
         'LineSelected will represent the number of double clicked item on the listbox 5
 
@@ -269,7 +269,7 @@ Public Class Main
         'listbox6 is a listbox control; index is a property that represents index WHICH item you have clicked on; items is the set of lines of listbox6;
 
         If ListBox1.SelectedIndex = -1 Then Exit Sub
-        LineSelected = ListBox1.SelectedIndex.ToString
+        LineSelected = ListBox1.SelectedIndex
 
         'LineSelected will represent the number of double clicked item on the listbox 6
 
@@ -303,7 +303,7 @@ Public Class Main
         'listbox7 is a listbox control; index is a property that represents index WHICH item you have clicked on; items is the set of lines of listbox7;
 
         If ListBox1.SelectedIndex = -1 Then Exit Sub
-        LineSelected = ListBox1.SelectedIndex.ToString
+        LineSelected = ListBox1.SelectedIndex
 
         'LineSelected will represent the number of double clicked item on the listbox 7
 
@@ -338,7 +338,7 @@ Public Class Main
 
         ' It deletes a line from ALL listBoxes according to the index of the selected item on the first listbox
 
-        Dim x As Integer = CInt(ListBox1.SelectedIndex.ToString)
+        Dim x As Integer = ListBox1.SelectedIndex
 
         ' x is the index (integer type) of the selected item on listbox1
         If x = -1 Then Exit Sub
@@ -524,7 +524,6 @@ Public Class Main
         Dim tmp4() As Byte
         Dim tmp5() As Byte
         Dim tmp6() As Byte
-        Dim tmp7() As Byte
 
         'connecting to the proccess
         Dim proc() = Process.GetProcessesByName("haloce")
@@ -641,7 +640,7 @@ Public Class Main
 
                 Dim ii As Integer
 
-                ii = CInt("0")
+                ii = 0
                 Dim m As Integer
                 Dim X As Single
                 Dim sleeper As Single
@@ -826,7 +825,7 @@ Public Class Main
         If GetKeyState(104) <> 0 Then ' Delete Last Camera Point
             If GetKeyState(104) <> 1 Then
                 Try
-                    Dim x As Integer = CInt(ListBox1.SelectedIndex.ToString)
+                    Dim x As Integer = ListBox1.SelectedIndex
                     ListBox2.Items.RemoveAt(x) ' removes item at index(from the index of the selected item on listbox1)
                     ListBox3.Items.RemoveAt(x) ' do the same thing for the other listboxes
                     ListBox4.Items.RemoveAt(x) ' do the same thing for the other listboxes
@@ -957,7 +956,6 @@ Public Class Main
 
         Dim Value(1) As Single
         Dim Value2(1) As Single
-        Dim tmp1() As Byte
 
         'connecting to the proccess
         Dim proc() = Process.GetProcessesByName("haloce")
@@ -974,13 +972,7 @@ Public Class Main
 
                 ReadProcessMemory(pOpen, Heading(0), Value(0), 4, 0)
 
-                tmp1 = BitConverter.GetBytes(Value(0))
-                'the 1st byte is the Hex(int) of the address
-
-                Value2(0) = BitConverter.ToSingle(tmp1, 0)
-                'Now tmp1 represents address (Base 0x16) to (Base 10) - not the address
-
-                FoV = Value2(0) - 0.02 'FoV Decrease from the game's value
+                FoV = Value(0) - 0.02 'FoV Decrease from the game's value
 
                 Value2(1) = FoV 'Creates the memory Value
 
@@ -1007,7 +999,6 @@ Public Class Main
 
         Dim Value(1) As Single
         Dim Value2(1) As Single
-        Dim tmp1() As Byte
 
         'connecting to the proccess
         Dim proc() = Process.GetProcessesByName("haloce")
@@ -1023,14 +1014,6 @@ Public Class Main
                 Heading(0) = &H6473EC
 
                 ReadProcessMemory(pOpen, Heading(0), Value(0), 4, 0)
-
-                tmp1 = BitConverter.GetBytes(Value(0))
-
-                'the 1st byte is the Hex(int) of the address
-
-                Value2(0) = BitConverter.ToSingle(tmp1, 0)
-                'Now tmp1 represents address (Base 0x16) to (Base 10) - not the address
-
 
                 If Options.CheckBox1.Checked = False Then
 
@@ -1051,7 +1034,7 @@ Public Class Main
 
                 End If
 
-                FoV = Value2(0) + CSng(FoV_Decrease) 'FoV Increase ( + ) from the game's value
+                FoV = Value(0) + FoV_Decrease 'FoV Increase ( + ) from the game's value
 
                 Value2(1) = FoV 'Creates the memory Value
 
