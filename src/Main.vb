@@ -803,27 +803,26 @@ Public Class Main
 
     Sub ShortCutKeys()
 
-        ' 97 to 104 are the virtual-key codes of numeric keypad 1 to 8, so 101 is keypad 5. A key
-        ' that is up gives 0 or 1, where the low bit only tracks toggling, so any other value
-        ' means the key is held down. Timer2 keeps the default 100 ms interval, so holding a key
-        ' repeats its action about ten times a second.
-        If GetKeyState(101) <> 0 Then ' ReadMem
-            If GetKeyState(101) <> 1 Then
+        ' A key that is up gives 0 or 1, where the low bit only tracks toggling, so any other
+        ' value means the key is held down. Timer2 keeps the default 100 ms interval, so holding
+        ' a key repeats its action about ten times a second.
+        If GetKeyState(Keys.NumPad5) <> 0 Then ' ReadMem
+            If GetKeyState(Keys.NumPad5) <> 1 Then
                 ReadMem()
                 DoBeep()
             End If
         End If
 
-        If GetKeyState(97) <> 0 Then '' goCinMode
-            If GetKeyState(97) <> 1 Then
+        If GetKeyState(Keys.NumPad1) <> 0 Then '' goCinMode
+            If GetKeyState(Keys.NumPad1) <> 1 Then
                 GoCinMode()
             End If
         End If
 
         ' This removes the row selected in ListBox1, as Button2 does, and ListBox1 again goes
         ' last. With nothing selected x is -1 and RemoveAt throws, which brings up the message.
-        If GetKeyState(104) <> 0 Then ' Delete Last Camera Point
-            If GetKeyState(104) <> 1 Then
+        If GetKeyState(Keys.NumPad8) <> 0 Then ' Delete Last Camera Point
+            If GetKeyState(Keys.NumPad8) <> 1 Then
                 Try
                     Dim x As Integer = ListBox1.SelectedIndex
                     ListBox2.Items.RemoveAt(x) ' removes item at index(from the index of the selected item on listbox1)
@@ -839,22 +838,22 @@ Public Class Main
             End If
         End If
 
-        If GetKeyState(99) <> 0 Then
-            If GetKeyState(99) <> 1 Then ' Camera()
+        If GetKeyState(Keys.NumPad3) <> 0 Then
+            If GetKeyState(Keys.NumPad3) <> 1 Then ' Camera()
                 Camera()
             End If
         End If
 
         ' Keypad 4 calls Decrease_FoV, which raises the stored value. Keypad 6 calls Increase_FoV,
         ' which lowers it.
-        If GetKeyState(100) <> 0 Then ' Decrease_FoV()
-            If GetKeyState(100) <> 1 Then
+        If GetKeyState(Keys.NumPad4) <> 0 Then ' Decrease_FoV()
+            If GetKeyState(Keys.NumPad4) <> 1 Then
                 Decrease_FoV()
             End If
         End If
 
-        If GetKeyState(102) <> 0 Then ' Increase_FoV()
-            If GetKeyState(102) <> 1 Then
+        If GetKeyState(Keys.NumPad6) <> 0 Then ' Increase_FoV()
+            If GetKeyState(Keys.NumPad6) <> 1 Then
                 Increase_FoV()
             End If
         End If
