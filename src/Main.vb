@@ -642,7 +642,7 @@ Public Class Main
 
                 ii = 0
                 Dim m As Integer
-                Dim X As Single
+                Dim Value6 As Single
                 Dim sleeper As Single
 
 
@@ -669,25 +669,25 @@ Public Class Main
                     VectorY = True
                 End If
 
-                Dim Full As Single
-                Dim Full2 As Single
-                Dim Full3 As Single
-                Dim Full4 As Single
-                Dim Full5 As Single
-                Dim Full6 As Single
+                Dim XStartVal As Single
+                Dim YStartVal As Single
+                Dim ZStartVal As Single
+                Dim XVecStartVal As Single
+                Dim YVecStartVal As Single
+                Dim FoVStartVal As Single
                 Dim XEndVal As Single
                 Dim YEndVal As Single
                 Dim ZEndVal As Single
-                Dim YStartVal As Single
-                Dim ZStartval As Single
+                Dim YVecEndVal As Single
+                Dim XVecEndVal As Single
                 Dim Speed As Single
-                Dim FoV_i As Single
+                Dim FoVEndVal As Single
                 Dim Between_nextXStart_andPreviousXEndVal As Single
                 Dim Between_nextYStart_andPreviousYEndVal As Single
                 Dim Between_nextZStart_andPreviousZEndVal As Single
-                Dim Between_Full4_andZStartVal As Single
-                Dim Between_Full5_andYStartVal As Single
-                Dim Between_Full6_andFoV_i As Single
+                Dim Between_nextXVecStart_andPreviousXVecEndVal As Single
+                Dim Between_nextYVecStart_andPreviousYVecEndVal As Single
+                Dim Between_nextFoVStart_andPreviousFoVEndVal As Single
                 Dim Value1 As Single
                 Dim Value2 As Single
                 Dim Value3 As Single
@@ -703,12 +703,12 @@ Public Class Main
                         ' row left selected by the ii + 1 step.
                         Speed = ListBox7.SelectedItem.ToString
                         ListBox1.SelectedIndex = ii
-                        Full = ListBox1.SelectedItem.ToString
-                        Full2 = ListBox2.SelectedItem.ToString
-                        Full3 = ListBox3.SelectedItem.ToString
-                        Full4 = ListBox4.SelectedItem.ToString
-                        Full5 = ListBox5.SelectedItem.ToString
-                        Full6 = ListBox6.SelectedItem.ToString
+                        XStartVal = ListBox1.SelectedItem.ToString
+                        YStartVal = ListBox2.SelectedItem.ToString
+                        ZStartVal = ListBox3.SelectedItem.ToString
+                        XVecStartVal = ListBox4.SelectedItem.ToString
+                        YVecStartVal = ListBox5.SelectedItem.ToString
+                        FoVStartVal = ListBox6.SelectedItem.ToString
                         ' On the last point ii + 1 is past the end, so setting the index throws
                         ' and the empty Catch ends the flight. The selection stays on the last
                         ' point, so the keypad delete shortcut then removes that point.
@@ -716,20 +716,20 @@ Public Class Main
                         XEndVal = ListBox1.SelectedItem.ToString
                         YEndVal = ListBox2.SelectedItem.ToString
                         ZEndVal = ListBox3.SelectedItem.ToString
-                        ZStartval = ListBox4.SelectedItem.ToString
-                        YStartVal = ListBox5.SelectedItem.ToString
-                        FoV_i = ListBox6.SelectedItem.ToString
+                        XVecEndVal = ListBox4.SelectedItem.ToString
+                        YVecEndVal = ListBox5.SelectedItem.ToString
+                        FoVEndVal = ListBox6.SelectedItem.ToString
                         ' Each step is the gap between two points divided by Speed, and the loop
                         ' below subtracts it Speed times, so the last write lands exactly on the
                         ' next point. Example: start 10, end 20 and Speed 1000 give a step of
                         ' -0.01, so 10.01 is written after the first pass and 20 after the
                         ' thousandth.
-                        Between_nextXStart_andPreviousXEndVal = (Full - XEndVal) / Speed
-                        Between_nextYStart_andPreviousYEndVal = (Full2 - YEndVal) / Speed
-                        Between_nextZStart_andPreviousZEndVal = (Full3 - ZEndVal) / Speed
-                        Between_Full4_andZStartVal = (Full4 - ZStartval) / Speed
-                        Between_Full5_andYStartVal = (Full5 - YStartVal) / Speed
-                        Between_Full6_andFoV_i = (Full6 - FoV_i) / Speed
+                        Between_nextXStart_andPreviousXEndVal = (XStartVal - XEndVal) / Speed
+                        Between_nextYStart_andPreviousYEndVal = (YStartVal - YEndVal) / Speed
+                        Between_nextZStart_andPreviousZEndVal = (ZStartVal - ZEndVal) / Speed
+                        Between_nextXVecStart_andPreviousXVecEndVal = (XVecStartVal - XVecEndVal) / Speed
+                        Between_nextYVecStart_andPreviousYVecEndVal = (YVecStartVal - YVecEndVal) / Speed
+                        Between_nextFoVStart_andPreviousFoVEndVal = (FoVStartVal - FoVEndVal) / Speed
 
 
                         ' Speed is the number of writes per segment, so with the default pause of
@@ -739,29 +739,29 @@ Public Class Main
 
                             LoopedAlready = LoopedAlready + 1
 
-                            Value1 = Full - Between_nextXStart_andPreviousXEndVal * (m + 1)
+                            Value1 = XStartVal - Between_nextXStart_andPreviousXEndVal * (m + 1)
 
                             buf(0) = Value1
 
-                            Value2 = Full2 - Between_nextYStart_andPreviousYEndVal * (m + 1)
+                            Value2 = YStartVal - Between_nextYStart_andPreviousYEndVal * (m + 1)
 
                             buf(1) = Value2
 
-                            Value3 = Full3 - Between_nextZStart_andPreviousZEndVal * (m + 1)
+                            Value3 = ZStartVal - Between_nextZStart_andPreviousZEndVal * (m + 1)
 
                             buf(2) = Value3
 
-                            Value4 = Full4 - Between_Full4_andZStartVal * (m + 1)
+                            Value4 = XVecStartVal - Between_nextXVecStart_andPreviousXVecEndVal * (m + 1)
 
                             buf(3) = Value4
 
-                            Value5 = Full5 - Between_Full5_andYStartVal * (m + 1)
+                            Value5 = YVecStartVal - Between_nextYVecStart_andPreviousYVecEndVal * (m + 1)
 
                             buf(4) = Value5
 
-                            X = Full6 - Between_Full6_andFoV_i * (m + 1)
+                            Value6 = FoVStartVal - Between_nextFoVStart_andPreviousFoVEndVal * (m + 1)
 
-                            buf(5) = X
+                            buf(5) = Value6
 
                             ' Protection 4 makes each 4-byte field read/write in the game before
                             ' it is written. This is repeated on every step.
