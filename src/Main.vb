@@ -844,17 +844,15 @@ Public Class Main
             End If
         End If
 
-        ' Keypad 4 calls Decrease_FoV, which raises the stored value. Keypad 6 calls Increase_FoV,
-        ' which lowers it.
-        If GetKeyState(Keys.NumPad4) <> 0 Then ' Decrease_FoV()
+        If GetKeyState(Keys.NumPad4) <> 0 Then ' Increase_FoV()
             If GetKeyState(Keys.NumPad4) <> 1 Then
-                Decrease_FoV()
+                Increase_FoV()
             End If
         End If
 
-        If GetKeyState(Keys.NumPad6) <> 0 Then ' Increase_FoV()
+        If GetKeyState(Keys.NumPad6) <> 0 Then ' Decrease_FoV()
             If GetKeyState(Keys.NumPad6) <> 1 Then
-                Increase_FoV()
+                Decrease_FoV()
             End If
         End If
 
@@ -949,7 +947,7 @@ Public Class Main
 
     End Sub
 
-    Sub Increase_FoV()
+    Sub Decrease_FoV()
 
         Dim Heading(1) As Integer
 
@@ -991,9 +989,9 @@ Public Class Main
 
     End Sub
 
-    Sub Decrease_FoV()
+    Sub Increase_FoV()
 
-        Dim FoV_Decrease As Single
+        Dim FoV_Increase As Single
         Dim Heading(1) As Integer
 
         Dim Value(1) As Single
@@ -1016,14 +1014,14 @@ Public Class Main
 
                 If Options.CheckBox1.Checked = False Then
 
-                    FoV_Decrease = 0.02F
+                    FoV_Increase = 0.02F
 
                 Else
 
                     Try
-                        ' If the text fails to convert, a message is shown and FoV_Decrease stays
+                        ' If the text fails to convert, a message is shown and FoV_Increase stays
                         ' 0, so FoV does not move.
-                        FoV_Decrease = Options.TextBox3.Text
+                        FoV_Increase = Options.TextBox3.Text
 
                     Catch ex As Exception
 
@@ -1033,7 +1031,7 @@ Public Class Main
 
                 End If
 
-                FoV = Value(0) + FoV_Decrease 'FoV Increase ( + ) from the game's value
+                FoV = Value(0) + FoV_Increase 'FoV Increase ( + ) from the game's value
 
                 Value2(1) = FoV 'Creates the memory Value
 

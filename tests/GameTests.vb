@@ -105,21 +105,21 @@ Public Class GameTests
 
     <Fact>
     Public Sub Keypad4RaisesAndKeypad6LowersTheGameFoV()
-        OnMain(Sub(m) m.Decrease_FoV())
+        OnMain(Sub(m) m.Increase_FoV())
         Assert.Equal(1.22F, Game.WaitFor(Function(v) v(5) <> 1.2F)(5), 5)
         Game.SetCamera("1 2 3 0.25 0.5 1.2")
-        OnMain(Sub(m) m.Increase_FoV())
+        OnMain(Sub(m) m.Decrease_FoV())
         Assert.Equal(1.18F, Game.WaitFor(Function(v) v(5) < 1.19F)(5), 5)
     End Sub
 
     <Fact>
     Public Sub FoVKeysStopAtTheirBounds()
         Game.SetCamera("1 2 3 0.25 0.5 1.65")
-        OnMain(Sub(m) m.Decrease_FoV())
+        OnMain(Sub(m) m.Increase_FoV())
         Threading.Thread.Sleep(200)
         Assert.Equal(1.65F, Game.WaitFor(Function(v) True)(5))
         Game.SetCamera("1 2 3 0.25 0.5 0.01")
-        OnMain(Sub(m) m.Increase_FoV())
+        OnMain(Sub(m) m.Decrease_FoV())
         Threading.Thread.Sleep(200)
         Assert.Equal(0.01F, Game.WaitFor(Function(v) True)(5))
     End Sub
@@ -129,7 +129,7 @@ Public Class GameTests
         OnMain(Sub(m)
                    Options.CheckBox1.Checked = True
                    Options.TextBox3.Text = "0.1"
-                   m.Decrease_FoV()
+                   m.Increase_FoV()
                End Sub)
         Assert.Equal(1.3F, Game.WaitFor(Function(v) v(5) <> 1.2F)(5), 5)
     End Sub
@@ -144,7 +144,7 @@ Public Class GameTests
                                         text = MessageText(box)
                                         box.Close()
                                     End Sub)
-                   m.Decrease_FoV()
+                   m.Increase_FoV()
                End Sub)
         Assert.Equal("Invalid Number for FoV Step!", text)
     End Sub
